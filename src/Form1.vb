@@ -106,9 +106,9 @@ Public Class Form1
                     Dim fileContent As String = System.IO.File.ReadAllText(selectedFilePath)
 
                     ' Split the content into sections
-                    Dim sections = fileContent.Split(New String() {"***"}, StringSplitOptions.None)
-                    ' Any "***" inside the title, tags or prompt makes more than three parts, so
-                    ' such a file is rejected.
+                    Dim sections = fileContent.Split(New String() {vbCrLf & "***" & vbCrLf, vbLf & "***" & vbLf}, 3, StringSplitOptions.None)
+                    ' Only the first two "***" lines part the file, so a "***" inside the title, tags
+                    ' or prompt stays in its field.
                     If sections.Length <> 3 Then
                         MsgBox("The selected file is not formatted correctly. Please select a valid MyCompass file.", vbExclamation, "Invalid File Format")
                         Return
@@ -116,8 +116,7 @@ Public Class Form1
 
                     ' Extract data from sections
                     Dim title As String = sections(0).Trim()
-                    ' Trim drops the line breaks written around each "***", so loaded values match
-                    ' what was saved.
+                    ' Trim drops blank space left around a part, so loaded values match what was saved.
                     Dim tags As String = sections(1).Trim()
                     Dim promptContent As String = sections(2).Trim()
 

@@ -45,16 +45,17 @@ Public Class Form1Tests
 
     <Fact>
     Sub LoadFillsFieldsOrRejectsAFileWithoutTwoSeparators()
-        Fill("my prompt", "{""steps"":20}", "art code", "a fox" & vbLf & "on a hill")
+        ' A "***" stop string and a markdown rule are text of their fields, not separators.
+        Fill("my prompt", "{""stop"":""***""}", "art code", "a fox" & vbLf & "***" & vbLf & "on a hill")
         ClickAndAnswer(form.btnSubmit)
         Fill("", "", "", "")
         Assert.Equal({"Success"}, ClickAndAnswer(form.btnExtractFromFile, Path.Combine(folder, "my_prompt.MyCompass")))
-        Assert.Equal({"my prompt", "{""steps"":20}", "art, code", "a fox" & vbLf & "on a hill"},
+        Assert.Equal({"my prompt", "{""stop"":""***""}", "art, code", "a fox" & vbLf & "***" & vbLf & "on a hill"},
                      {form.textboxFileName.Text, form.textboxTitle.Text, form.textboxTags.Text, form.richtextboxPrompt.Text})
 
         File.WriteAllText(Path.Combine(folder, "bad.MyCompass"), "title" & vbLf & "***" & vbLf & "tags")
         Assert.Equal({"Invalid File Format"}, ClickAndAnswer(form.btnExtractFromFile, Path.Combine(folder, "bad.MyCompass")))
         Assert.Equal("my prompt", form.textboxFileName.Text)
-        Assert.Equal("{""steps"":20}", form.textboxTitle.Text)
+        Assert.Equal("{""stop"":""***""}", form.textboxTitle.Text)
     End Sub
 End Class
