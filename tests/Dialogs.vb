@@ -19,8 +19,13 @@ Module Dialogs
                         Dim controls = AllControls(dialog)
                         Dim fileName = controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text = "")
                         If fileName IsNot Nothing AndAlso path IsNot Nothing Then
+                            ' Mono's dialog refuses Open while the folder it remembers from an earlier run is
+                            ' gone, so it first opens the file's own folder.
+                            Dim open = controls.OfType(Of Button)().First(Function(b) b.Text = "Open")
+                            fileName.Text = IO.Path.GetDirectoryName(path)
+                            open.PerformClick()
                             fileName.Text = path
-                            controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                            open.PerformClick()
                         Else
                             captions.Add(dialog.Text)
                             controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
